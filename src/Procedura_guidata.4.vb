@@ -946,7 +946,6 @@ Partial Public Class Procedura_guidata
 
     Private mappaBaud() As Integer = {0, 1, 2, 3, 5, 7, 8, 9}
     ' variabili BT
-    Dim hexImg As New HexImage
     Dim openFileDialog1 As New OpenFileDialog
 
     Private Sub ToolStripMenuItem1_Click(ByVal sender As Object, ByVal e As System.EventArgs)

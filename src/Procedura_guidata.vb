@@ -71,7 +71,7 @@ Partial Public Class Procedura_guidata
 #Region "Programmazione Bootloader"
 
     'Lines of Hex
-    Private hexImage As HexImage
+    Private hexImage As New HexImage
     'Object supporting serial communications
     Private serialCommProc As SerialCommandProcessor
 
