@@ -644,14 +644,13 @@ Partial Public Class Procedura_guidata
                 analogica.dstMBreg = (mValues(4))                                                '60206
                 Call setNomeAnalogica(vali, analogica)
 
-                ' VB checks Integer overflow here. A high word of &H8000 or more makes mValues(5)
-                ' * 65536 throw OverflowException, and the Catch turns that into a silent False.
+                ' Each value is a high word and a low word, read as receiveModbus reads them.
                 ' Example: words &H0001 and &H86A0 give 65536 + 34464 = 100000.
-                analogica.scala(0) = (mValues(5) * 65536) + mValues(6)
-                analogica.scala(1) = (mValues(7) * 65536) + mValues(8)
-                analogica.scala(2) = (mValues(9) * 65536) + mValues(10)
-                analogica.scala(3) = (mValues(11) * 65536) + mValues(12)
-                analogica.fault = (mValues(13) * 65536) + mValues(14)
+                analogica.scala(0) = getSignedLong(mValues, 5)
+                analogica.scala(1) = getSignedLong(mValues, 7)
+                analogica.scala(2) = getSignedLong(mValues, 9)
+                analogica.scala(3) = getSignedLong(mValues, 11)
+                analogica.fault = getSignedLong(mValues, 13)
 
                 ' BIT26-8: Config. fault antenna
                 '  0: Antenna = Mantenimento ultimo valore non perso

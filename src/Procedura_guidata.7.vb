@@ -181,8 +181,8 @@ Partial Public Class Procedura_guidata
         Next
 
         ' Entries after pos move down one slot to close the gap. For example, removing pos 2 puts
-        ' old entry 3 into slot 2. Slots from 18 upward are left as Nothing.
-        For i = pos + 1 To 18
+        ' old entry 3 into slot 2. The last slot is left as Nothing.
+        For i = pos + 1 To 19
             temp(i - 1) = digitali(i)
         Next
 
@@ -193,7 +193,7 @@ Partial Public Class Procedura_guidata
     End Sub
 
     ''' <summary>
-    ''' Same as RemoveDigitaleAT but with 50 slots. Slots from 48 upward are left as Nothing.
+    ''' Same as RemoveDigitaleAT but with 50 slots. The last slot is left as Nothing.
     ''' </summary>
     Public Sub RemoveAnalogicaAT(ByVal pos As Integer)
         Dim i As Integer
@@ -202,7 +202,7 @@ Partial Public Class Procedura_guidata
             temp(i) = analogiche(i)
         Next
 
-        For i = pos + 1 To 48
+        For i = pos + 1 To 49
             temp(i - 1) = analogiche(i)
         Next
 
@@ -264,8 +264,9 @@ Partial Public Class Procedura_guidata
             cmbModbusCom.SelectedIndex = 0
             For i As Integer = 0 To porte.Length - 1
                 If checkConnected(porte(i)) Then
-                    txtStato.Text = My.Resources.StNonConnesso
-                    Return False
+                    cmbModbusCom.SelectedIndex = i
+                    showStatoConnesso()
+                    Return True
                 End If
             Next
         End If

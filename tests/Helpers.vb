@@ -57,6 +57,8 @@ Public Module Ui
         For Each l As String In {"digsrg.txt", "digdst.txt", "anasrg.txt", "anadst.txt"}
             If Not IO.File.Exists(Path.Combine(dir, l)) Then IO.File.Copy(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, l), Path.Combine(dir, l))
         Next
+        ' The program looks for default.zlink1 beside the running executable, here the test runner.
+        Procedura_guidata.default_ini = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "default.zlink1")
         Dim f As New Procedura_guidata()
         f.Show()
         Application.DoEvents()
@@ -107,7 +109,8 @@ Public Class Device
     End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
-        If Not socat.HasExited Then socat.Kill()
+        ' SIGTERM lets socat remove its link; the stand-in ends with its input.
+        If Not socat.HasExited Then Process.Start("kill", socat.Id.ToString()).WaitForExit()
         socat.WaitForExit()
         Dim sw As Stopwatch = Stopwatch.StartNew()
         While IO.File.Exists(Port) AndAlso sw.ElapsedMilliseconds < 3000
