@@ -50,6 +50,41 @@ Public Module Ui
                    End Sub)
     End Function
 
+    ''' <summary>Runs act and then lets the message loop run until done holds, answering as Run does.</summary>
+    Public Function Until(ByVal act As Action, ByVal done As Func(Of Boolean), Optional ByVal file As String = Nothing,
+                          Optional ByVal handler As Func(Of Form, Boolean) = Nothing, Optional ByVal ms As Integer = 60000) As List(Of String)
+        Return Run(Sub()
+                       act()
+                       Dim sw As Stopwatch = Stopwatch.StartNew()
+                       While Not done() AndAlso sw.ElapsedMilliseconds < ms
+                           Application.DoEvents()
+                           Threading.Thread.Sleep(10)
+                       End While
+                   End Sub, file, False, handler)
+    End Function
+
+    ''' <summary>Home, Configure, Next, manual search, the port chosen, Next: the connected page 7.</summary>
+    Public Function Connect(ByVal f As Procedura_guidata, Optional ByVal port As String = Device.Port) As List(Of String)
+        f.btnStartConfigurazione.PerformClick()
+        f.btnAvanti.PerformClick()
+        f.btnRicercaMan.PerformClick()
+        f.cmbModbusCom.SelectedItem = port
+        Return Run(Sub() f.btnAvanti.PerformClick())
+    End Function
+
+    ''' <summary>Clicks the row numbered index + 1 of a channel list, as a user does.</summary>
+    Public Sub ClickRow(ByVal list As ucZLINKlist, ByVal index As Integer)
+        Dim item As ucZLINKitem = list.Controls.OfType(Of ucZLINKitem).First(Function(i) i.txtNum.Text = CStr(index + 1))
+        GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+            Invoke(item.txtNum, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+    End Sub
+
+    ''' <summary>The rows of a channel list in order: number, source and destination names.</summary>
+    Public Function Rows(ByVal list As ucZLINKlist) As List(Of String)
+        Return list.Controls.OfType(Of ucZLINKitem).Where(Function(i) i.Visible AndAlso list.Controls.Contains(i)).
+            OrderBy(Function(i) CInt(i.txtNum.Text)).Select(Function(i) $"{i.txtNum.Text} {i.txtSrg.Text} {i.txtDst.Text}").ToList()
+    End Function
+
     ''' <summary>The main window on its home page, with the module lists in the settings folder.</summary>
     Public Function Start() As Procedura_guidata
         Dim dir As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "Dratefen", "Easy_Z_LINK1")
@@ -97,16 +132,27 @@ Public Class Device
 
     ''' <summary>Reads registers of the stand-in as a Modbus master.</summary>
     Public Function Read(ByVal address As Integer, ByVal start As Integer, ByVal count As Integer) As Integer()
+        Dim values() As Integer = Nothing
+        Master(address, Sub(rtu) values = rtu.Read_Holding_Registers(start, count))
+        Return values
+    End Function
+
+    Private Sub Master(ByVal address As Integer, ByVal act As Action(Of clsModbus))
         Dim com As New clsSeriale
         com.Serial_Open(Port, 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.Two, 500, IO.Ports.Handshake.None)
         Dim rtu As New clsModbus With {.Address = address, .nRetry = 1, .Timeout = 1000}
         rtu.Modbus_setSerial(com)
         Try
-            Return rtu.Read_Holding_Registers(start, count)
+            act(rtu)
         Finally
             com.Serial_Close()
         End Try
-    End Function
+    End Sub
+
+    ''' <summary>Writes one register of the stand-in as a Modbus master.</summary>
+    Public Sub Write(ByVal address As Integer, ByVal register As Integer, ByVal value As Integer)
+        Master(address, Sub(rtu) rtu.Write_Single_Register(register, value))
+    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         ' SIGTERM lets socat remove its link; the stand-in ends with its input.
