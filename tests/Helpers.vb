@@ -81,7 +81,7 @@ Public Module Ui
 
     ''' <summary>The rows of a channel list in order: number, source and destination names.</summary>
     Public Function Rows(ByVal list As ucZLINKlist) As List(Of String)
-        Return list.Controls.OfType(Of ucZLINKitem).Where(Function(i) i.Visible AndAlso list.Controls.Contains(i)).
+        Return list.Controls.OfType(Of ucZLINKitem).Where(Function(i) list.Controls.Contains(i)).
             OrderBy(Function(i) CInt(i.txtNum.Text)).Select(Function(i) $"{i.txtNum.Text} {i.txtSrg.Text} {i.txtDst.Text}").ToList()
     End Function
 
