@@ -207,6 +207,7 @@ Partial Public Class Procedura_guidata
 
             Threading.Thread.Sleep(1000)
             barUpdate.Visible = True
+            stopUpdate.Visible = True
 
             ' This starts the erase only. Timer6 follows it to doneDelete, which starts the write,
             ' and Timer1 follows that to doneUpdate.
@@ -340,6 +341,7 @@ Partial Public Class Procedura_guidata
         End If
 
         barUpdate.Visible = False
+        stopUpdate.Visible = False
         btnAvanti.Enabled = False
         btnIndietro.Enabled = True
         ButtonHome.Enabled = True

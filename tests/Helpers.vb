@@ -122,7 +122,7 @@ Public Class Device
 
     Public Sub New(Optional ByVal args As String = "--fw 100")
         Dim exe As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ZLINK1Device.exe")
-        socat = Process.Start(New ProcessStartInfo("socat", $"pty,raw,echo=0,link={Port} EXEC:""mono {exe} {args} --log {LogFile}""") With {.UseShellExecute = False})
+        socat = Process.Start(New ProcessStartInfo("socat", $"pty,raw,echo=0,link={Port} EXEC:""mono {exe} {args.Replace(",", "\,")} --log {LogFile}""") With {.UseShellExecute = False})
         Dim sw As Stopwatch = Stopwatch.StartNew()
         While Not IO.File.Exists(Port) AndAlso sw.ElapsedMilliseconds < 5000
             Threading.Thread.Sleep(50)
@@ -149,9 +149,9 @@ Public Class Device
         End Try
     End Sub
 
-    ''' <summary>Writes one register of the stand-in as a Modbus master.</summary>
-    Public Sub Write(ByVal address As Integer, ByVal register As Integer, ByVal value As Integer)
-        Master(address, Sub(rtu) rtu.Write_Single_Register(register, value))
+    ''' <summary>Writes registers of the stand-in as a Modbus master.</summary>
+    Public Sub Write(ByVal address As Integer, ByVal start As Integer, ByVal ParamArray values() As Integer)
+        Master(address, Sub(rtu) rtu.Write_Multiple_Register(start, values.Length, values))
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
