@@ -43,9 +43,7 @@ Public Class ChannelTests
 
     ''' <summary>Offline, new configuration, remote I/O master, Next to page 12.</summary>
     Public Shared Sub ToChannels(ByVal f As Procedura_guidata)
-        f.btnStartConfigurazione.PerformClick()
-        f.btnAvanti.PerformClick()
-        f.btnOffline.PerformClick()
+        Ui.Offline(f)
         Ui.Run(Sub() f.btnNuovaCfg.PerformClick())
         f.cmbFunzionamento.SelectedIndex = 1
         f.ComboBoxTipoMSSL.SelectedIndex = 0

@@ -47,9 +47,7 @@ Public Class ConfigurationTests
 
     ''' <summary>Offline, page 7, modify, load from file: page 9.</summary>
     Public Shared Function LoadFile(ByVal f As Procedura_guidata, ByVal file As String) As List(Of String)
-        f.btnStartConfigurazione.PerformClick()
-        f.btnAvanti.PerformClick()
-        f.btnOffline.PerformClick()
+        Ui.Offline(f)
         f.btnModCfg.PerformClick()
         Return Ui.Run(Sub() f.btnLoadFile.PerformClick(), file)
     End Function
@@ -83,9 +81,7 @@ Public Class ConfigurationTests
         Dim file As String = Path.GetTempFileName() & ".zlink1"
         Dim f As Procedura_guidata = Ui.Start()
         Try
-            f.btnStartConfigurazione.PerformClick()
-            f.btnAvanti.PerformClick()
-            f.btnOffline.PerformClick()
+            Ui.Offline(f)
             Prepare(f)
             Assert.Empty(Ui.Run(Sub() f.btnSaveCfgFile.PerformClick(), file))
             Assert.Equal("305419896", INI_LEGGI(file, "CONFIGURATION", "RADIO NET KEY", ""))

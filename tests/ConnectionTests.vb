@@ -71,9 +71,7 @@ Public Class ConnectionTests
     Public Sub OfflineWorksWithoutDevice()
         Dim f As Procedura_guidata = Ui.Start()
         Try
-            f.btnStartConfigurazione.PerformClick()
-            f.btnAvanti.PerformClick()
-            f.btnOffline.PerformClick()
+            Ui.Offline(f)
             Assert.Equal(7, Ui.Page(f))
             Assert.False(f.btnLoadStrum.Enabled)
             Assert.False(f.Btn_InviaCfg.Enabled)

@@ -63,6 +63,13 @@ Public Module Ui
                    End Sub, file, False, handler)
     End Function
 
+    ''' <summary>Home, Configure, Next, offline: page 7 without a device.</summary>
+    Public Sub Offline(ByVal f As Procedura_guidata)
+        f.btnStartConfigurazione.PerformClick()
+        f.btnAvanti.PerformClick()
+        f.btnOffline.PerformClick()
+    End Sub
+
     ''' <summary>Home, Configure, Next, manual search, the port chosen, Next: the connected page 7.</summary>
     Public Function Connect(ByVal f As Procedura_guidata, Optional ByVal port As String = Device.Port) As List(Of String)
         f.btnStartConfigurazione.PerformClick()

@@ -6,9 +6,7 @@ Public Class WizardTests
     Public Sub NewConfigurationLoadsTheFactoryValues()
         Dim f As Procedura_guidata = Ui.Start()
         Try
-            f.btnStartConfigurazione.PerformClick()
-            f.btnAvanti.PerformClick()
-            f.btnOffline.PerformClick()
+            Ui.Offline(f)
             Assert.Empty(Ui.Run(Sub() f.btnNuovaCfg.PerformClick()))
             Assert.Equal(3, Ui.Page(f))
             Assert.Equal({"9600", "None", "Bridge", My.Resources.bridgeMaster},
