@@ -2,10 +2,10 @@ Imports System.IO
 
 Public Class FirmwareTests
     ''' <summary>
-    ''' Writes zlink1.hex with image as the application from &amp;H1000, holding firmware number fw
-    ''' at &amp;H1010; with corrupt set, one record's checksum is wrong.
+    ''' Writes zlink1.hex with image from address start (the application area begins at &amp;H1000),
+    ''' holding firmware number fw at start + &amp;H10; with corrupt set, one record's checksum is wrong.
     ''' </summary>
-    Private Shared Function HexFile(ByVal fw As Integer, ByVal image() As Byte, Optional ByVal corrupt As Boolean = False) As String
+    Private Shared Function HexFile(ByVal fw As Integer, ByVal image() As Byte, Optional ByVal corrupt As Boolean = False, Optional ByVal start As Integer = &H1000) As String
         Dim dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())
         Directory.CreateDirectory(dir)
         For a As Integer = 0 To image.Length - 1
@@ -15,7 +15,7 @@ Public Class FirmwareTests
         image(&H11) = CByte(fw >> 8)
         Dim lines As New List(Of String)
         For a As Integer = 0 To image.Length - 1 Step 16
-            Dim rec As New List(Of Byte) From {16, CByte((&H1000 + a) >> 8), CByte(a And &HFF), 0}
+            Dim rec As New List(Of Byte) From {16, CByte((start + a) >> 8), CByte((start + a) And &HFF), 0}
             rec.AddRange(image.Skip(a).Take(16))
             Dim sum As Integer = rec.Sum(Function(b) CInt(b))
             rec.Add(CByte((256 - (sum And &HFF) + If(corrupt AndAlso a = 64, 1, 0)) And &HFF))
@@ -39,14 +39,17 @@ Public Class FirmwareTests
         Dim flash As String = Path.GetTempFileName()
         Dim image(&HBFFF) As Byte
         Dim bad As String = HexFile(321, image, True)
+        Dim outside As String = HexFile(321, image, start:=&H800)
         Dim good As String = HexFile(321, image)
         Using d As New Device($"--fw 100 --flash {flash}")
             Dim f As Procedura_guidata = Ui.Start()
             Try
                 ToUpgrade(f)
                 Assert.Equal("100", f.txtFWVersion.Text)
-                Ui.Run(Sub() f.btnSelectFWUpdate.PerformClick(), bad)
-                Assert.False(f.btnSendUpdateFw.Enabled)
+                For Each refused As String In {bad, outside}
+                    Ui.Run(Sub() f.btnSelectFWUpdate.PerformClick(), refused)
+                    Assert.False(f.btnSendUpdateFw.Enabled)
+                Next
                 Ui.Run(Sub() f.btnSelectFWUpdate.PerformClick(), good)
                 Assert.Equal("321", f.txtFwCode.Text)
                 Assert.True(f.btnSendUpdateFw.Enabled)
