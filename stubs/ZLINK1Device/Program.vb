@@ -189,7 +189,7 @@ Module Program
                 ok = addr >= &H1000
                 If ok Then data.CopyTo(2, flash, addr, data.Count - 2)
                 answer.AddRange(data.GetRange(0, 2))
-            Case 5
+            Case 5, 6
             Case Else
                 Return
         End Select
@@ -202,7 +202,7 @@ Module Program
         Next
         frame.Add(CByte((256 - (sum And &HFF)) And &HFF))
         Send(frame)
-        If cmd = 5 Then
+        If cmd >= 5 Then
             bootloader = False
             regs(1)(1) = flash(&H1010) + 256 * flash(&H1011)
             If flashFile IsNot Nothing Then File.WriteAllBytes(flashFile, flash)
