@@ -106,15 +106,26 @@ Public Class SerialCommandProcessor
     Public Sub ResponseTimeoutCheck()
         Dim sw As Stopwatch = Stopwatch.StartNew()
         While pending IsNot Nothing AndAlso com.Serial_isOpen() AndAlso sw.ElapsedMilliseconds < 80
-            Dim answer() As Byte = ReadFrame(10)
-            If answer IsNot Nothing AndAlso answer(0) = pending(1) Then
-                pending = Nothing
-                Advance(answer)
-            ElseIf sentAt.ElapsedMilliseconds > AnswerTimeout Then
-                If sent >= Tries Then pending = Nothing Else Resend()
-            End If
+            Dim answer() As Byte = Poll(10)
+            If answer IsNot Nothing Then Advance(answer)
         End While
     End Sub
+
+    ''' <summary>
+    ''' Waits up to timeoutMs for the answer to the pending request and returns it; when none came,
+    ''' resends the request if it is late, or drops it after the last try, and returns Nothing.
+    ''' </summary>
+    Private Function Poll(ByVal timeoutMs As Integer) As Byte()
+        Dim answer() As Byte = ReadFrame(timeoutMs)
+        If answer IsNot Nothing AndAlso answer(0) = pending(1) Then
+            pending = Nothing
+            Return answer
+        End If
+        If sentAt.ElapsedMilliseconds > AnswerTimeout Then
+            If sent >= Tries Then pending = Nothing Else Resend()
+        End If
+        Return Nothing
+    End Function
 
     ''' <summary>Sends the next erase or write request after an answer, or marks the end.</summary>
     Private Sub Advance(ByVal answer() As Byte)
@@ -166,13 +177,8 @@ Public Class SerialCommandProcessor
     ''' <summary>Waits for the answer to the pending request, resending it when late.</summary>
     Private Function WaitAnswer() As Byte()
         While pending IsNot Nothing
-            Dim answer() As Byte = ReadFrame(AnswerTimeout)
-            If answer IsNot Nothing AndAlso answer(0) = pending(1) Then
-                pending = Nothing
-                Return answer
-            ElseIf sentAt.ElapsedMilliseconds > AnswerTimeout Then
-                If sent >= Tries Then pending = Nothing Else Resend()
-            End If
+            Dim answer() As Byte = Poll(AnswerTimeout)
+            If answer IsNot Nothing Then Return answer
         End While
         Return Nothing
     End Function
@@ -186,9 +192,9 @@ Public Class SerialCommandProcessor
     Private Function ReadFrame(ByVal timeoutMs As Integer) As Byte()
         Dim b() As Byte = com.Serial_Read(1, timeoutMs)
         If b.Length = 0 OrElse b(0) <> &HA5 Then Return Nothing
-        Dim head() As Byte = com.Serial_Read(2, AnswerTimeout)
+        Dim head() As Byte = com.Serial_Read(2)
         If head.Length < 2 Then Return Nothing
-        Dim rest() As Byte = com.Serial_Read(head(1) + 1, AnswerTimeout)
+        Dim rest() As Byte = com.Serial_Read(head(1) + 1)
         If rest.Length < head(1) + 1 Then Return Nothing
         Dim sum As Integer = head(0) + head(1)
         For Each x As Byte In rest

@@ -39,17 +39,6 @@ Public Module Ui
         Return shown
     End Function
 
-    ''' <summary>Lets the message loop run for ms milliseconds, answering message boxes with OK.</summary>
-    Public Function Wait(ByVal ms As Integer) As List(Of String)
-        Return Run(Sub()
-                       Dim sw As Stopwatch = Stopwatch.StartNew()
-                       While sw.ElapsedMilliseconds < ms
-                           Application.DoEvents()
-                           Threading.Thread.Sleep(10)
-                       End While
-                   End Sub)
-    End Function
-
     ''' <summary>Runs act and then lets the message loop run until done holds, answering as Run does.</summary>
     Public Function Until(ByVal act As Action, ByVal done As Func(Of Boolean), Optional ByVal file As String = Nothing,
                           Optional ByVal handler As Func(Of Form, Boolean) = Nothing, Optional ByVal ms As Integer = 60000) As List(Of String)
