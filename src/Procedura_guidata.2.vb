@@ -408,6 +408,7 @@ Partial Public Class Procedura_guidata
                 End If
                 ' This is reached when address 254 answered but address 1 did not identify itself
                 ' with "S". In that case fw keeps its previous value.
+                mCom.Serial_Close()
                 Return 1 'comunque sia ho trovato qualcuno
             Else
                 ' The port is closed first so it is free for the bootloader probe that follows.
@@ -677,13 +678,13 @@ Partial Public Class Procedura_guidata
         reply(ind + 1) = v Mod 65536
     End Sub
     Private Sub setSignedLong(ByRef reply As Integer(), ByVal ind As Integer, ByVal v As Long, Optional ByVal IsSigned As Boolean = False)
-        ' With IsSigned, -1 gives 65535, 65535 and -70000 gives 65534, 61072, which are the 32-bit
-        ' two's complement words. Without it, both words keep their negative values, so -70000
-        ' gives -1 and -4464.
+        ' With IsSigned, -1 gives 65535, 65535, -65536 gives 65535, 0 and -70000 gives 65534, 61072,
+        ' which are the 32-bit two's complement words. Without it, both words keep their negative
+        ' values, so -70000 gives -1 and -4464.
         If v < 0 Then
             If IsSigned Then
-                reply(ind) = 65535 - Math.Abs(v \ 65536)
-                reply(ind + 1) = 65536 - Math.Abs(v Mod 65536)
+                reply(ind) = (v + 4294967296L) \ 65536
+                reply(ind + 1) = (v + 4294967296L) Mod 65536
             Else 'caso impedimento numeri negativi --> inserisco dello spazio
                 reply(ind) = v \ 65536
                 reply(ind + 1) = v Mod 65536

@@ -83,11 +83,11 @@ Partial Public Class Procedura_guidata
             If (mValues(3) = 0) Then
                 ' Serial code: baud index = code \ 4, and the two low bits pick parity and stop
                 ' bits (0: parity 0, one stop; 1: parity 1; 2: parity 2; 3: parity 0, two stops).
-                ' Code 0 alone sets the stop-bit value to 0. Example: 13 = 3 * 4 + 1 gives baud 3,
-                ' parity 1, one stop. Codes above 31 leave all three controls unchanged.
+                ' Example: 13 = 3 * 4 + 1 gives baud 3, parity 1, one stop. Codes above 31 leave
+                ' all three controls unchanged.
                 Me.ComboBoxBaudFisico.SelectedIndex = 0
                 Me.ComboBoxParityFisico.SelectedIndex = 0
-                Me.NumericUpDownBitStopFisico.Value = 0
+                Me.NumericUpDownBitStopFisico.Value = 1
             ElseIf (mValues(3) = 1) Then
                 Me.ComboBoxBaudFisico.SelectedIndex = 0
                 Me.ComboBoxParityFisico.SelectedIndex = 1
@@ -219,7 +219,7 @@ Partial Public Class Procedura_guidata
             ' FINE lettura porta seriale 
             ' =======================================
 
-            Me.ComboBoxCifraturaRadio.SelectedIndex = (mValues(4) / 256)
+            Me.ComboBoxCifraturaRadio.SelectedIndex = (mValues(4) \ 256)
 
             pBar2.Value = 35
             ' DEFINIZIONE RETE
@@ -458,8 +458,8 @@ Partial Public Class Procedura_guidata
                 End If
 
                 analogiche(index - 1) = analogica
-                ' 55 + 30 * (index / 30) is 55 + index, so channel 10 shows 65.
-                pBar2.Value = 55 + CInt(30.0F * (index / 30.0F))
+                ' Analog channels advance the bar from 55 to 85 over the 50 channels.
+                pBar2.Value = 55 + CInt(30.0F * (index / 50.0F))
                 index = index + 1
             Loop While (index <= 50)
             numAnalogiche = index - 1
@@ -677,9 +677,9 @@ Partial Public Class Procedura_guidata
                 '1  	  NO ATTACH  ->  ENABLE SCAN
                 '0  	  ATTACH     -> DISABLE SCAN
 
-                If ((mValues(0) And &H80) <> 0) Then
-                    ' This read takes bit 7 as the fault flag: set gives faultMode 0, clear gives
-                    ' 1.
+                If ((mValues(0) And &H40) <> 0) Then
+                    ' Bit 6 is the fault flag, as in receiveModbus: set gives faultMode 0, clear
+                    ' gives 1.
                     analogica.faultMode = 0
                 Else
                     analogica.faultMode = 1

@@ -12,9 +12,10 @@ Partial Public Class Procedura_guidata
     Private Sub checkVersione()
         Dim version As Version = Nothing
         Dim url As String = ""
+        Dim reader As XmlTextReader = Nothing
         Try
             Dim updateXML As String = INI_LEGGI(inifile, sezGenerale, keyUpdate, "")
-            Dim reader As XmlTextReader = New XmlTextReader(updateXML)
+            reader = New XmlTextReader(updateXML)
             ' With no resolver, external DTDs and entities in the update file are not fetched.
             reader.XmlResolver = Nothing
             reader.MoveToContent()
@@ -49,6 +50,7 @@ Partial Public Class Procedura_guidata
                 visualizzaMsg(My.Resources.versioneAggiornata)
             End If
         Catch ex As Exception
+            If reader IsNot Nothing Then reader.Close()
             visualizzaMsgErrore(My.Resources.Aggiornamento, ex)
         End Try
     End Sub

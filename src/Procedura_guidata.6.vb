@@ -96,6 +96,9 @@ Partial Public Class Procedura_guidata
                 lblFwCode.Visible = False
                 Return -1
             End If
+        Else
+            serialCommProc.portClose()
+            Timer5.Stop()
         End If
         Return 0
     End Function
@@ -183,6 +186,10 @@ Partial Public Class Procedura_guidata
             If (Not updateBLon) Then
                 If (sendModbusToBL(False) = False) Then
                     visualizzaMsg(My.Resources.Errore)
+                    ButtonHome.Enabled = True
+                    btnIndietro.Enabled = True
+                    btnSelectFWUpdate.Enabled = True
+                    btnSendUpdateFw.Enabled = True
                     Exit Sub
                 End If
             End If
@@ -200,8 +207,14 @@ Partial Public Class Procedura_guidata
             Timer5.Start()
 
             If (Not serialCommProc.CheckBL()) Then
+                Timer6.Stop()
+                Timer5.Stop()
                 visualizzaMsg(My.Resources.Errore)
                 serialCommProc.CloseSerialPort()
+                ButtonHome.Enabled = True
+                btnIndietro.Enabled = True
+                btnSelectFWUpdate.Enabled = True
+                btnSendUpdateFw.Enabled = True
                 Exit Sub
             End If
 

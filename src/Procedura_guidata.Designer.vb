@@ -2948,7 +2948,7 @@ Partial Class Procedura_guidata
         'btnAnaGiu
         '
         Me.btnAnaGiu.BackColor = System.Drawing.Color.LightSkyBlue
-        Me.btnAnaGiu.BackgroundImage = My.Resources.Resources.porta_su
+        Me.btnAnaGiu.BackgroundImage = My.Resources.Resources.porta_giu
         resources.ApplyResources(Me.btnAnaGiu, "btnAnaGiu")
         Me.btnAnaGiu.Cursor = System.Windows.Forms.Cursors.Hand
         Me.btnAnaGiu.Name = "btnAnaGiu"
@@ -2963,7 +2963,7 @@ Partial Class Procedura_guidata
         'btnAnaSu
         '
         Me.btnAnaSu.BackColor = System.Drawing.Color.LightSkyBlue
-        Me.btnAnaSu.BackgroundImage = My.Resources.Resources.porta_giu
+        Me.btnAnaSu.BackgroundImage = My.Resources.Resources.porta_su
         resources.ApplyResources(Me.btnAnaSu, "btnAnaSu")
         Me.btnAnaSu.Cursor = System.Windows.Forms.Cursors.Hand
         Me.btnAnaSu.Name = "btnAnaSu"

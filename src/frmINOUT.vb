@@ -201,6 +201,7 @@ Public Class frmINOUT
             lblMBreg.Visible = True
             cmbAnaSize.Visible = False
             numMBbit.Visible = False
+            numMBbit.Enabled = True
             lblMBbit.Visible = False
         Else
             Dim k As String = cmbRisorsaDispositivo.SelectedItem
@@ -264,10 +265,10 @@ Public Class frmINOUT
 
     Public Function ricercaRisorsaSrgDigitale(ByRef c As clsDigitale) As Integer
         Dim app As String = ""
-        ' riga restarts at 0 each time srgNome changes. The result is therefore a position inside
-        ' one device's group, which matches the order reloadRisorse* fills cmbRisorsaDispositivo.
-        ' This only holds if each device's modules sit next to each other in moduli. Returns -1
-        ' when nothing matches.
+        ' riga restarts at 0 each time srgNome changes, and only the selected device's group can
+        ' match. The result is therefore a position inside that group, which matches the order
+        ' reloadRisorse* fills cmbRisorsaDispositivo. This only holds if each device's modules sit
+        ' next to each other in moduli. Returns -1 when nothing matches.
         Dim riga As Integer = 0
         For i As Integer = 0 To moduli.Count - 1
             Dim m As clsDigitale = CType(moduli(i), clsDigitale)
@@ -277,7 +278,7 @@ Public Class frmINOUT
             End If
             ' Entries in moduli are compared with the register and bit of c plus one. So c holds
             ' 0-based values, while the list entries hold them 1-based.
-            If m.srgMBtype = c.srgMBtype And m.srgMBreg = c.srgMBreg + 1 And m.srgMBbit = c.srgMBbit + 1 Then
+            If m.srgNome = cmbTipoDispositivo.SelectedItem And m.srgMBtype = c.srgMBtype And m.srgMBreg = c.srgMBreg + 1 And m.srgMBbit = c.srgMBbit + 1 Then
                 Return riga
             End If
             riga += 1
@@ -295,7 +296,7 @@ Public Class frmINOUT
                 riga = 0
                 app = m.srgNome
             End If
-            If m.srgMBtype = c.dstMBtype And m.srgMBreg = c.dstMBreg + 1 And m.srgMBbit = c.dstMBbit + 1 Then
+            If m.srgNome = cmbTipoDispositivo.SelectedItem And m.srgMBtype = c.dstMBtype And m.srgMBreg = c.dstMBreg + 1 And m.srgMBbit = c.dstMBbit + 1 Then
                 Return riga
             End If
             riga += 1
@@ -312,7 +313,7 @@ Public Class frmINOUT
                 riga = 0
                 app = m.srgNome
             End If
-            If m.srgMBtype = c.srgMBtype And m.srgMBreg = c.srgMBreg + 1 Then
+            If m.srgNome = cmbTipoDispositivo.SelectedItem And m.srgMBtype = c.srgMBtype And m.srgMBreg = c.srgMBreg + 1 Then
                 Return riga
             End If
             riga += 1
@@ -329,7 +330,7 @@ Public Class frmINOUT
                 riga = 0
                 app = m.srgNome
             End If
-            If m.srgMBtype = c.dstMBtype And m.srgMBreg = c.dstMBreg + 1 Then
+            If m.srgNome = cmbTipoDispositivo.SelectedItem And m.srgMBtype = c.dstMBtype And m.srgMBreg = c.dstMBreg + 1 Then
                 Return riga
             End If
             riga += 1
@@ -352,11 +353,13 @@ Public Class frmINOUT
         Else
             ' initing is raised so the SelectedIndex = 0 inside the reload does not trigger
             ' setDigitale early. It is cleared before the found row is selected, so that selection
-            ' does fire the handler and loads the module's values.
+            ' does fire the handler and loads the module's values. A resource no longer listed
+            ' leaves the device's first row.
             initing = True
             reloadRisorseDigitali()
             initing = False
-            cmbRisorsaDispositivo.SelectedIndex = ricercaRisorsaSrgDigitale(c)
+            Dim riga As Integer = ricercaRisorsaSrgDigitale(c)
+            If riga <> -1 Then cmbRisorsaDispositivo.SelectedIndex = riga
         End If
         numMBaddr.Value = c.srgMBaddr
         txtNome.Text = c.srgNome
@@ -373,7 +376,8 @@ Public Class frmINOUT
             initing = True
             reloadRisorseDigitali()
             initing = False
-            cmbRisorsaDispositivo.SelectedIndex = ricercaRisorsaDstDigitale(c)
+            Dim riga As Integer = ricercaRisorsaDstDigitale(c)
+            If riga <> -1 Then cmbRisorsaDispositivo.SelectedIndex = riga
         End If
         numMBaddr.Value = c.dstMBaddr
         txtNome.Text = c.dstNome
@@ -389,7 +393,8 @@ Public Class frmINOUT
             initing = True
             reloadRisorseAnalogica()
             initing = False
-            cmbRisorsaDispositivo.SelectedIndex = ricercaRisorsaSrgAnalogica(c)
+            Dim riga As Integer = ricercaRisorsaSrgAnalogica(c)
+            If riga <> -1 Then cmbRisorsaDispositivo.SelectedIndex = riga
         End If
         numMBaddr.Value = c.srgMBaddr
         txtNome.Text = c.srgNome
@@ -404,7 +409,8 @@ Public Class frmINOUT
             initing = True
             reloadRisorseAnalogica()
             initing = False
-            cmbRisorsaDispositivo.SelectedIndex = ricercaRisorsaDstAnalogica(c)
+            Dim riga As Integer = ricercaRisorsaDstAnalogica(c)
+            If riga <> -1 Then cmbRisorsaDispositivo.SelectedIndex = riga
         End If
         numMBaddr.Value = c.dstMBaddr
         txtNome.Text = c.dstNome

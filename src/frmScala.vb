@@ -86,10 +86,11 @@ Public Class frmScala
     End Sub
 
     Private Sub set16s(ByRef n As NumericUpDown, ByVal v As Integer, ByVal b As Boolean)
-        ' This must run before Maximum is lowered, or the control would clamp the value first. For
-        ' example, 40000 becomes 25536.
+        ' This must run before Maximum is lowered, or the control would clamp the value first. The
+        ' 16 bits are read as signed: for example, 40000 becomes -25536.
         If n.Value > 32767 Then
-            n.Value = 65536 - n.Value
+            n.Minimum = -32768
+            n.Value = n.Value - 65536
         End If
         n.Maximum = 32767
         n.Minimum = -32768

@@ -30,6 +30,7 @@ Public Class ucZLINKstatList
         For i As Integer = 0 To items.Length - 1
             Dim item As ucZLINKstatItem = items(i)
             Controls.Remove(item)
+            item.Dispose()
         Next
 
         ' Leaves an empty array, so the next row starts again at the top.

@@ -14,6 +14,7 @@ Public Class ucZLINKlist
         For index = 0 To items.Length - 1
             Dim copy = items(index)
             Me.Controls.Remove(copy)
+            copy.Dispose()
         Next
 
         ReDim items(-1)
@@ -54,6 +55,7 @@ Public Class ucZLINKlist
         Dim tmp(next_item - 2) As ucZLINKitem
         Dim item = items(pos)
         Me.Controls.Remove(item)
+        item.Dispose()
         If next_item > 1 Then
 
             For index = 0 To pos - 1

@@ -104,6 +104,34 @@ Public Class ChannelTests
             Ui.ClickRow(f.UcZLINKlistDigitali, 0)
             f.btnDigDel.PerformClick()
             Assert.Equal({"1 in2 out2"}, Ui.Rows(f.UcZLINKlistDigitali))
+
+            ' A resource that two devices share reopens in the device it was saved on; once it is
+            ' no longer listed, the device's first shows. Back on a free point, the bit is editable.
+            f.moduliDigitaliSrg.Add(New clsDigitale With {.srgNome = "DIN16", .dstNome = "Input 9", .srgMBtype = 1, .srgMBreg = 9, .srgMBbit = 1})
+            f.moduliDigitaliSrg.Add(New clsDigitale With {.srgNome = "DIN16", .dstNome = "Input 1", .srgMBtype = 1, .srgMBreg = 1, .srgMBbit = 1})
+            Ui.Run(Sub() f.btnDigAdd.PerformClick(), handler:=Digital(
+                Sub(io)
+                    io.cmbTipoDispositivo.SelectedItem = "DIN16"
+                    io.cmbRisorsaDispositivo.SelectedItem = "Input 1"
+                    io.btnOK.PerformClick()
+                End Sub, Sub(io) Point(io, "out3", 0, 1, 3), False))
+            Dim reopened As New List(Of Object), bitEditable As Boolean
+            For Each listed As Boolean In {True, False}
+                If Not listed Then f.moduliDigitaliSrg.RemoveAt(f.moduliDigitaliSrg.Count - 1)
+                Ui.ClickRow(f.UcZLINKlistDigitali, 1)
+                Ui.Run(Sub() f.btnDigModifica.PerformClick(), handler:=Function(w As Form)
+                    Dim io As frmINOUT = TryCast(w, frmINOUT)
+                    If io Is Nothing Then Return True
+                    reopened.Add(io.cmbRisorsaDispositivo.SelectedItem)
+                    io.cmbTipoDispositivo.SelectedIndex = 0
+                    io.cmbMBreqTipo.SelectedIndex = 2
+                    bitEditable = io.numMBbit.Enabled
+                    io.btnCancel.PerformClick()
+                    Return True
+                End Function)
+            Next
+            Assert.Equal({"Input 1", "Input 9"}, reopened)
+            Assert.True(bitEditable)
         Finally
             Ui.Close(f)
         End Try
@@ -144,6 +172,34 @@ Public Class ChannelTests
             Assert.Equal({"1 level valve", "2 temp fan"}, Ui.Rows(f.UcZLINKlistAnalogiche))
             f.btnAnaDel.PerformClick()
             Assert.Equal({"1 level valve"}, Ui.Rows(f.UcZLINKlistAnalogiche))
+
+            ' A resource that two devices share reopens in the device it was saved on; a 16-bit
+            ' unsigned value above 32767 turns into the same bits read as signed.
+            f.moduliAnalogicaSrg.Add(New clsAnalogica With {.srgNome = "AIN8", .dstNome = "Channel 9", .srgMBtype = 3, .srgMBreg = 9})
+            f.moduliAnalogicaSrg.Add(New clsAnalogica With {.srgNome = "AIN8", .dstNome = "Channel 1", .srgMBtype = 3, .srgMBreg = 1})
+            Ui.Run(Sub() f.btnAnaAdd.PerformClick(), handler:=Analog(
+                Sub(io)
+                    io.cmbTipoDispositivo.SelectedItem = "AIN8"
+                    io.cmbRisorsaDispositivo.SelectedItem = "Channel 1"
+                    io.btnOK.PerformClick()
+                End Sub, Sub(io) Point(io, "out", 2, 1, 3), 0, {0, 40000, 0, 100}))
+            Dim reopened As Object = Nothing, signed As Decimal
+            Ui.ClickRow(f.UcZLINKlistAnalogiche, 1)
+            Ui.Run(Sub() f.btnAnaModifica.PerformClick(), handler:=Function(w As Form)
+                Dim io As frmINOUT = TryCast(w, frmINOUT)
+                Dim s As frmScala = TryCast(w, frmScala)
+                If io IsNot Nothing Then
+                    If w.Text = My.Resources.analogicaInput Then reopened = io.cmbRisorsaDispositivo.SelectedItem
+                    io.btnOK.PerformClick()
+                ElseIf s IsNot Nothing Then
+                    s.cmbAnaSize.SelectedIndex = 2
+                    signed = s.numIngressoFineScala.Value
+                    s.btnCancel.PerformClick()
+                End If
+                Return True
+            End Function)
+            Assert.Equal("Channel 1", reopened)
+            Assert.Equal(-25536D, signed)
         Finally
             Ui.Close(f)
         End Try

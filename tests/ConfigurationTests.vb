@@ -126,6 +126,16 @@ Public Class ConfigurationTests
                 Assert.Equal(1, f.cmbFunzionamento.SelectedIndex)
                 Assert.Equal({"1 pump lamp"}, Ui.Rows(f.UcZLINKlistDigitali))
                 Assert.Equal({"1 level valve"}, Ui.Rows(f.UcZLINKlistAnalogiche))
+
+                ' 46 analog channels, and the field-bus code 0: 2400 baud, no parity, one stop bit.
+                For i As Integer = 1 To 45
+                    d.Write(1, 2000 + i * 15, &H200)
+                Next
+                d.Write(254, 7, 0)
+                f.btnIndietro.PerformClick()
+                Assert.Equal({My.Resources.ReadOk}, Ui.Run(Sub() f.btnLoadStrum.PerformClick()))
+                Assert.Equal(46, Ui.Rows(f.UcZLINKlistAnalogiche).Count)
+                Assert.Equal({0D, 0D, 1D}, {f.ComboBoxBaudFisico.SelectedIndex, f.ComboBoxParityFisico.SelectedIndex, f.NumericUpDownBitStopFisico.Value})
             Finally
                 Ui.Close(f)
             End Try

@@ -72,6 +72,32 @@ Public Class FirmwareTests
         End Using
     End Sub
 
+    ''' <summary>A send that the port leaves unanswered, from the application and from the bootloader: an error, and the page stays usable.</summary>
+    <Fact>
+    Public Sub UnansweredUpdateLeavesThePageUsable()
+        Dim good As String = HexFile(321, New Byte(1023) {})
+        Using d As New Device()
+            Dim f As Procedura_guidata = Ui.Start()
+            Try
+                For Each bootloader As Boolean In {False, True}
+                    f.ButtonHome.PerformClick()
+                    If bootloader Then
+                        d.Write(1, 100, 5)
+                        Ui.Connect(f)
+                    Else
+                        ToUpgrade(f)
+                    End If
+                    f.cmbModbusCom.SelectedItem = "/dev/ttyS0"
+                    Ui.Run(Sub() f.btnSelectFWUpdate.PerformClick(), good)
+                    Assert.Equal({My.Resources.UpdateWarn, My.Resources.Errore}, Ui.Run(Sub() f.btnSendUpdateFw.PerformClick()))
+                    Assert.Equal({True, True, True, True, False, False}, {f.ButtonHome.Enabled, f.btnIndietro.Enabled, f.btnSelectFWUpdate.Enabled, f.btnSendUpdateFw.Enabled, f.Timer5.Enabled, f.Timer6.Enabled})
+                Next
+            Finally
+                Ui.Close(f)
+            End Try
+        End Using
+    End Sub
+
     <Fact>
     Public Sub StopEndsTheUpdateAsFailed()
         Dim image(1023) As Byte
