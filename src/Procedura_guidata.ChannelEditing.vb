@@ -57,32 +57,32 @@ Partial Public Class Procedura_guidata
 
     Private Sub btnAnaModifica_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAnaModifica.Click
         Dim pos As Integer
-        Dim frmdigsrg As frmINOUT
-        Dim frmdigdst As frmINOUT
-        Dim frmdigscala As frmScala
-        Dim dig As clsAnalogica
+        Dim frmanasrg As frmINOUT
+        Dim frmanadst As frmINOUT
+        Dim frmanascala As frmScala
+        Dim ana As clsAnalogica
 
         ' -1 means no row is selected, so nothing is opened.
         pos = UcZLINKlistAnalogiche.getSelected
         If pos <> -1 Then
             'finestra moduli
-            frmdigsrg = New frmINOUT(1, False, moduliAnalogicaSrg, My.Resources.analogicaInput, Location, Size)
-            frmdigsrg.initAnaSrg(analogiche(pos))
-            If frmdigsrg.ShowDialog = DialogResult.OK Then
+            frmanasrg = New frmINOUT(1, False, moduliAnalogicaSrg, My.Resources.analogicaInput, Location, Size)
+            frmanasrg.initAnaSrg(analogiche(pos))
+            If frmanasrg.ShowDialog = DialogResult.OK Then
 
-                frmdigdst = New frmINOUT(1, True, moduliAnalogicaDst, My.Resources.analogicaOutput, Location, Size)
-                frmdigdst.initAnaDst(analogiche(pos))
-                If frmdigdst.ShowDialog = DialogResult.OK Then
+                frmanadst = New frmINOUT(1, True, moduliAnalogicaDst, My.Resources.analogicaOutput, Location, Size)
+                frmanadst.initAnaDst(analogiche(pos))
+                If frmanadst.ShowDialog = DialogResult.OK Then
 
-                    frmdigscala = New frmScala(Location, Size)
-                    frmdigscala.init(analogiche(pos))
-                    If frmdigscala.ShowDialog = DialogResult.OK Then
+                    frmanascala = New frmScala(Location, Size)
+                    frmanascala.init(analogiche(pos))
+                    If frmanascala.ShowDialog = DialogResult.OK Then
 
                         ' The entry is rebuilt from all three dialogs and put back at the same
                         ' index, so array and list stay aligned.
-                        dig = New clsAnalogica(frmdigsrg, frmdigdst, frmdigscala)
-                        analogiche(pos) = dig
-                        UcZLINKlistAnalogiche.modifica(pos, dig.srgNome, dig.dstNome)
+                        ana = New clsAnalogica(frmanasrg, frmanadst, frmanascala)
+                        analogiche(pos) = ana
+                        UcZLINKlistAnalogiche.modifica(pos, ana.srgNome, ana.dstNome)
                     End If
                 End If
             End If
@@ -92,7 +92,7 @@ Partial Public Class Procedura_guidata
         Dim pos As Integer
         Dim frmdigsrg As frmINOUT
         Dim frmdigdst As frmINOUT
-        Dim frmdigscala As frmDigitale
+        Dim frmdigoptions As frmDigitale
         Dim dig As clsDigitale
 
         pos = UcZLINKlistDigitali.getSelected
@@ -106,12 +106,12 @@ Partial Public Class Procedura_guidata
                 frmdigdst.initDigDst(digitali(pos))
                 If frmdigdst.ShowDialog = DialogResult.OK Then
 
-                    frmdigscala = New frmDigitale(Location, Size)
-                    frmdigscala.init(digitali(pos))
+                    frmdigoptions = New frmDigitale(Location, Size)
+                    frmdigoptions.init(digitali(pos))
                     ' The entry is replaced only when all three dialogs return OK.
-                    If frmdigscala.ShowDialog = DialogResult.OK Then
+                    If frmdigoptions.ShowDialog = DialogResult.OK Then
 
-                        dig = New clsDigitale(frmdigsrg, frmdigdst, frmdigscala)
+                        dig = New clsDigitale(frmdigsrg, frmdigdst, frmdigoptions)
                         digitali(pos) = dig
                         UcZLINKlistDigitali.modifica(pos, dig.srgNome, dig.dstNome)
                     End If
@@ -238,7 +238,7 @@ Partial Public Class Procedura_guidata
     ''' <summary>
     ''' Each track bar step is 31.25 ms. For example, 4 gives 125 and 3 gives 93.75.
     ''' </summary>
-    Private Sub TrackBarTimeoutBus_Scroll_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBarTimeoutBus.ValueChanged
+    Private Sub TrackBarTimeoutBus_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBarTimeoutBus.ValueChanged
         TextBoxmsTimeoutBus.Text = TrackBarTimeoutBus.Value * 31.25
     End Sub
 
@@ -288,7 +288,7 @@ Partial Public Class Procedura_guidata
 
     End Sub
 
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpgrade.Click
+    Private Sub btnUpgrade_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpgrade.Click
         stato = 14
         btnIndietro.Enabled = True
         btnAvanti.Enabled = False

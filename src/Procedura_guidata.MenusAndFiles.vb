@@ -227,7 +227,7 @@ Partial Public Class Procedura_guidata
     ''' Inverse of Int32_To_UnsignedShort: when bit 15 is set the value is read as negative, for
     ''' example 65534 (&amp;HFFFE) becomes -2. Only the low 16 bits are meant to be passed in.
     ''' </summary>
-    Private Function getint(ByVal val As Int32) As Integer
+    Private Function UnsignedShort_To_Int32(ByVal val As Int32) As Integer
         Dim app As Integer
         ' Under Option Strict Off a nonzero And result converts to True, so this tests bit 15
         ' alone.
@@ -251,7 +251,7 @@ Partial Public Class Procedura_guidata
 
 #Region "Funzioni configurazione"
 
-    Private Sub TrackBarTimeoutRadio_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBarTimeoutRadio.ValueChanged
+    Private Sub TrackBarTimeoutRadio_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBarTimeoutRadio.ValueChanged
         ' Each trackbar step is 31.25 ms, for example 4 steps give 125 ms. The product is
         ' implicitly turned into text because Option Strict is Off.
         TextBoxmsTimeoutRadio.Text = TrackBarTimeoutRadio.Value * 31.25
@@ -279,10 +279,10 @@ Partial Public Class Procedura_guidata
             If (dlgIn.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
                 Dim dlgOut As frmINOUT = New frmINOUT(0, True, moduliDigitaliDst, My.Resources.digitaliOutput, Location, Size)
                 If (dlgOut.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
-                    Dim dlgScala As frmDigitale = New frmDigitale(Location, Size)
-                    dlgScala.initNew()
-                    If (dlgScala.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
-                        Dim digitale As clsDigitale = New clsDigitale(dlgIn, dlgOut, dlgScala)
+                    Dim dlgOptions As frmDigitale = New frmDigitale(Location, Size)
+                    dlgOptions.initNew()
+                    If (dlgOptions.ShowDialog() = System.Windows.Forms.DialogResult.OK) Then
+                        Dim digitale As clsDigitale = New clsDigitale(dlgIn, dlgOut, dlgOptions)
                         ' The entry is stored at the current count before the count is
                         ' incremented, so slots 0 to numDigitali-1 are always filled. The list
                         ' control is appended in the same order, so its selected index matches the

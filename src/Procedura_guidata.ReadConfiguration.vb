@@ -990,7 +990,7 @@ Partial Public Class Procedura_guidata
     ''' <summary>
     ''' All four timers stop before the reset to state 0, so no pending tick acts on the home state.
     ''' </summary>
-    Private Sub Button2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonHome.Click
+    Private Sub ButtonHome_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ButtonHome.Click
         Timer8.Stop()
         Timer4.Stop()
         Timer3.Stop()
