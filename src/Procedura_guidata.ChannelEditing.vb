@@ -14,11 +14,8 @@ Partial Public Class Procedura_guidata
                 ' The port is closed first so Serial_Open can reopen it with the settings below.
                 mCom.Serial_Close()
             End If
-            Dim BaudRate As String = cmbModbusBaud.Items(cmbModbusBaud.SelectedIndex)
-            'we do not execute that check, thus we chosen a BaudRate 
 
-
-            mCom.Serial_Open(cmbModbusCom.Items(cmbModbusCom.SelectedIndex), 9600, Parity.None, 8, StopBits.Two, CInt(500), Handshake.None)
+            mCom.Serial_Open(cmbModbusCom.Items(cmbModbusCom.SelectedIndex), 9600, Parity.None, 8, StopBits.Two, 500, Handshake.None)
             mRtu.Modbus_setSerial(mCom)
 
             ' Up to 3 retries, each waiting 1000 ms for a reply.
@@ -27,12 +24,9 @@ Partial Public Class Procedura_guidata
             mRtu.Timeout = 1000
 
 
-            Dim val() As Integer = {}
-            Dim regscrittura(6) As Integer
-
             ' Writes value &H8 to register 100 at slave address 1. An empty reply array counts as
             ' no answer and is reported as an error with no exception.
-            val = mRtu.Write_Single_Register(100, &H8)
+            Dim val() As Integer = mRtu.Write_Single_Register(100, &H8)
 
             If val.Length = 0 Then
                 rcvModbusError(Nothing)
@@ -252,8 +246,7 @@ Partial Public Class Procedura_guidata
     End Sub
 
     Private Function ricercaOffline() As Boolean
-        Dim porte() As String = {}
-        porte = mCom.Get_Serial()
+        Dim porte() As String = mCom.Get_Serial()
         ' After sorting and reversing, names are in descending string order, not numeric order.
         ' For example, COM3, COM2, COM10, COM1.
         Array.Sort(porte)

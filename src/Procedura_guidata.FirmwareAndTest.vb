@@ -237,7 +237,6 @@ Partial Public Class Procedura_guidata
 
     Private Sub BackgroundWorker1_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles BackgroundWorker1.DoWork
 
-        Dim worker As System.ComponentModel.BackgroundWorker = CType(sender, System.ComponentModel.BackgroundWorker)
         Dim hexImageResult As HexImage.FileOpenResult
 
         hexImageResult = hexImage.OpenHexFile(openFileDialog1)
@@ -761,10 +760,7 @@ Partial Public Class Procedura_guidata
     End Sub
 
     Private Function getDisp(ByRef v() As Integer, ByVal offset As Integer) As Integer
-        Dim dispositivo As Integer
-
-        dispositivo = v(offset) \ 256
-        Return dispositivo
+        Return v(offset) \ 256
     End Function
 
     ''' <summary>
@@ -869,22 +865,18 @@ Partial Public Class Procedura_guidata
     Private Function receiveModbusTest() As Boolean
 
         Try
-            Dim baud As String
             Dim vect() As Integer
             Dim count As Integer
             Dim i As Integer
             Dim n As Integer
             Dim j As Integer
             Dim v As Integer
-            Dim failCnt As Integer
-            Dim writeFailCnt As Integer
 
             ' The port is closed before and after each exchange so other steps can open mCom.
             If (mCom.Serial_isOpen()) Then
                 mCom.Serial_Close()
             End If
 
-            baud = cmbModbusBaud.Items(cmbModbusBaud.SelectedIndex)
             mCom.Serial_Open(cmbModbusCom.Items(cmbModbusCom.SelectedIndex), 9600, Parity.None, 8, StopBits.Two, 500, Handshake.None)
             mRtu.Modbus_setSerial(mCom)
 
@@ -894,10 +886,8 @@ Partial Public Class Procedura_guidata
 
 
             'lettura input analogici e digitali
-            ReDim vect(-1)
             pBarReading.Value = 5
 
-            ReDim vect(6)
             ' Ten registers are read from 200: the read failure counter, the write failure
             ' counter, then 8 status registers (slots 0 to 63). An empty array is treated as no
             ' answer.
@@ -1018,28 +1008,19 @@ Partial Public Class Procedura_guidata
 
 
         Try
-            Dim baud As String
-            Dim vect() As Integer
-            Dim ret() As Integer
-            Dim i As Integer
-
             If (mCom.Serial_isOpen()) Then
                 mCom.Serial_Close()
             End If
 
-            baud = cmbModbusBaud.Items(cmbModbusBaud.SelectedIndex)
             mCom.Serial_Open(cmbModbusCom.Items(cmbModbusCom.SelectedIndex), 9600, Parity.None, 8, StopBits.Two, 500, Handshake.None)
             mRtu.Modbus_setSerial(mCom)
 
             mRtu.nRetry = 3
             mRtu.Address = 1
             mRtu.Timeout = 1000
-            ReDim vect(-1)
-
-            ReDim vect(6)
 
             ' An empty result is treated as no answer from the device.
-            ret = mRtu.Write_Single_Register(100, 7)
+            Dim ret() As Integer = mRtu.Write_Single_Register(100, 7)
             If (ret.Length = 0) Then
                 rcvModbusError(Nothing)
                 Return False

@@ -293,15 +293,13 @@ Partial Public Class Procedura_guidata
             mRtu.nRetry = 3
             mRtu.Timeout = 1000
             mRtu.Address = 254
-            Dim rh As Integer() = New Integer(-1) {}
-            rh = mRtu.Read_Holding_Registers(0, 4)
+            Dim rh As Integer() = mRtu.Read_Holding_Registers(0, 4)
             If rh.Length <> 4 Then
                 mCom.Serial_Close()
                 Return False
             End If
             mRtu.Address = 1
-            Dim reply As Integer() = New Integer(-1) {}
-            reply = mRtu.Read_Holding_Registers(0, 2)
+            Dim reply As Integer() = mRtu.Read_Holding_Registers(0, 2)
             If reply.Length = 2 And (rh.Length = 4) Then
                 If (reply(0) \ 256) = Asc("S") Then
                     fw = reply(1)
@@ -332,9 +330,8 @@ Partial Public Class Procedura_guidata
             mRtu.nRetry = 1
             mRtu.Timeout = 1000
             mRtu.Address = 1
-            Dim reply As Integer() = New Integer(-1) {}
 
-            reply = mRtu.Read_Holding_Registers(0, 2)
+            Dim reply As Integer() = mRtu.Read_Holding_Registers(0, 2)
             If reply.Length = 2 Then
                 If (reply(0) \ 256) = Asc("S") Then
                     fw = reply(1)
@@ -393,12 +390,10 @@ Partial Public Class Procedura_guidata
             mRtu.nRetry = 1
             mRtu.Timeout = 1000
             mRtu.Address = 254 'verifico se connesso a modo running
-            Dim rh As Integer() = New Integer(-1) {}
-            rh = mRtu.Read_Holding_Registers(0, 4)
+            Dim rh As Integer() = mRtu.Read_Holding_Registers(0, 4)
             If rh.Length = 4 Then
                 mRtu.Address = 1
-                Dim reply As Integer() = New Integer(-1) {}
-                reply = mRtu.Read_Holding_Registers(0, 2)
+                Dim reply As Integer() = mRtu.Read_Holding_Registers(0, 2)
                 If reply.Length = 2 Then
                     If (reply(0) \ 256) = Asc("S") Then
                         fw = reply(1)

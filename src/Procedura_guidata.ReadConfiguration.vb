@@ -15,7 +15,6 @@ Partial Public Class Procedura_guidata
             If (mCom.Serial_isOpen()) Then
                 mCom.Serial_Close()         ' chiude la connessione (se aperta)
             End If
-            Dim baud As String = Me.cmbModbusBaud.Items(Me.cmbModbusBaud.SelectedIndex)
             ' The port is opened at a fixed 9600 baud, 8 data bits, no parity, two stop bits and
             ' no handshake.
             mCom.Serial_Open(Me.cmbModbusCom.Items(Me.cmbModbusCom.SelectedIndex), 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.Two, 500, IO.Ports.Handshake.None)
@@ -28,10 +27,8 @@ Partial Public Class Procedura_guidata
             mRtu.Address = 254
             mRtu.Timeout = 1000
 
-            ReDim mValues(-1)
             pBar2.Value = 5
 
-            ReDim mValues(6)
             ' An empty array is the failure signal from every read. Each one aborts, closes the
             ' port through rcvModbusError and returns False.
             mValues = mRtu.Read_Holding_Registers(0, 4)
@@ -255,13 +252,9 @@ Partial Public Class Procedura_guidata
             Dim index As Integer
             Dim digitale As clsDigitale
             Dim vali() As Integer
-            ReDim vali(17)
             index = 1
             Do
-                Dim a As frmINOUT = Nothing
-                Dim b As frmINOUT = Nothing
-                Dim d As frmDigitale = Nothing
-                digitale = New clsDigitale(a, b, d)
+                digitale = New clsDigitale(Nothing, Nothing, Nothing)
 
                 ' Digital channel i takes 6 registers at 1000 + (i - 1) * 6 and an 18-register
                 ' name block at 10000 + (i - 1) * 18. Example: channel 3 reads 1012 and 10036.
@@ -347,10 +340,7 @@ Partial Public Class Procedura_guidata
             ' name block from 10360, which is 10000 + 20 * 18, just past the 20 digital name
             ' blocks. Example: channel 2 reads 2015 and 10378.
             Do
-                Dim b As frmINOUT = Nothing
-                Dim a As frmINOUT = Nothing
-                Dim c As frmScala = Nothing
-                analogica = New clsAnalogica(a, b, c)
+                analogica = New clsAnalogica(Nothing, Nothing, Nothing)
 
                 ' =======================================
                 ' LETTURA INDIRIZZI MODBUS REMIO ANALOGHICI
@@ -494,27 +484,20 @@ Partial Public Class Procedura_guidata
                 mCom.Serial_Close()         ' chiude la connessione (se aperta)
             End If
             ' inizializza ModBus
-            Dim baud As String = Me.cmbModbusBaud.Items(Me.cmbModbusBaud.SelectedIndex)
             mCom.Serial_Open(Me.cmbModbusCom.Items(Me.cmbModbusCom.SelectedIndex), 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.Two, 500, IO.Ports.Handshake.None)
             mRtu.Modbus_setSerial(mCom)
             mRtu.nRetry = 3
             mRtu.Address = 1
             mRtu.Timeout = 1000
-            ReDim mValues(-1)
             ' indirizzi digitali
             Dim index As Integer
             Dim digitale As clsDigitale
 
             Dim vali() As Integer
 
-
-            ReDim vali(17)
             index = 1
             Do
-                Dim a As frmINOUT = Nothing
-                Dim b As frmINOUT = Nothing
-                Dim d As frmDigitale = Nothing
-                digitale = New clsDigitale(a, b, d)
+                digitale = New clsDigitale(Nothing, Nothing, Nothing)
                 mValues = mRtu.Read_Holding_Registers(1000 + ((index - 1) * 6), 6)
 
                 If (mValues.Length = 0) Then
@@ -583,10 +566,7 @@ Partial Public Class Procedura_guidata
             Dim tmpID As UShort
 
             Do
-                Dim a As frmINOUT = Nothing
-                Dim b As frmINOUT = Nothing
-                Dim c As frmScala = Nothing
-                analogica = New clsAnalogica(a, b, c)
+                analogica = New clsAnalogica(Nothing, Nothing, Nothing)
                 ' =======================================
                 ' LETTURA INDIRIZZI MODBUS REMIO ANALOGICI
                 ' =======================================

@@ -16,19 +16,11 @@ Partial Public Class Procedura_guidata
             'si assicura che la porta sia chiusa
             If mCom.Serial_isOpen() Then mCom.Serial_Close()
 
-            Dim nToCheck As String = ""
-
-            Dim tmp As String
-
-            nToCheck = ""
-
             ' With no port selected, SelectedIndex is -1 and this lookup throws. The Catch reports
             ' that as a send error.
-            tmp = CType(cmbModbusBaud.Items(cmbModbusBaud.SelectedIndex), String)
-
             ' The configuration link always runs at 9600 baud, 8 data bits, no parity, 2 stop
             ' bits, whatever baud is chosen in cmbModbusBaud.
-            mCom.Serial_Open(CType(cmbModbusCom.Items(cmbModbusCom.SelectedIndex), String), 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.Two, 500, IO.Ports.Handshake.None)
+            mCom.Serial_Open(cmbModbusCom.Items(cmbModbusCom.SelectedIndex), 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.Two, 500, IO.Ports.Handshake.None)
 
             mRtu.Modbus_setSerial(mCom)
 
@@ -41,8 +33,6 @@ Partial Public Class Procedura_guidata
 
             'scrive l'indirizzo della scheda
             Dim values(5) As Integer
-            Dim reply() As Byte ''temp
-            ReDim reply(-1)
 
             If ComboBoxModel.SelectedIndex = 0 Then
 
@@ -53,7 +43,7 @@ Partial Public Class Procedura_guidata
                 ' example, 300 (0x012C) gives 0x2801 and 0x2C04. Bits above 16 are masked off.
                 values(1) = CInt(&H2800 + ((CLng(NumericUpDownTimeoutDiscovery.Value) And &HFF00) / 256))
                 values(2) = CInt((CLng(NumericUpDownTimeoutDiscovery.Value) And &HFF) * 256 + 4)
-                values(3) = CInt(&H3)
+                values(3) = &H3
             Else
                 values(0) = &H1113
                 values(1) = &H2704
@@ -414,16 +404,7 @@ Partial Public Class Procedura_guidata
             'se la porta e' gia' aperta la chiude
             If mCom.Serial_isOpen() Then mCom.Serial_Close()
 
-            Dim nToCheck As String = ""
-
-            Dim tmp As String
-
-            nToCheck = ""
-
-
-            tmp = CType(cmbModbusBaud.Items(cmbModbusBaud.SelectedIndex), String)
-
-            mCom.Serial_Open(CType(cmbModbusCom.Items(cmbModbusCom.SelectedIndex), String), 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.Two, 500, IO.Ports.Handshake.None)
+            mCom.Serial_Open(cmbModbusCom.Items(cmbModbusCom.SelectedIndex), 9600, IO.Ports.Parity.None, 8, IO.Ports.StopBits.Two, 500, IO.Ports.Handshake.None)
 
             mRtu.Modbus_setSerial(mCom)
 
@@ -434,10 +415,6 @@ Partial Public Class Procedura_guidata
             mRtu.Address = 1
 
             mRtu.Timeout = 1000
-
-            Dim values(5) As Integer
-            Dim reply() As Byte
-            ReDim reply(-1)
 
             If (mRtu.Write_Single_Register(100, 5).Length = 0) Then
                 sendModbusError(Nothing, sh)
