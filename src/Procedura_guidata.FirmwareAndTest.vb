@@ -620,7 +620,7 @@ Partial Public Class Procedura_guidata
             ' Clearing the items resets the selection, so the index is saved and then restored.
             ' Master or slave keeps its position when the mode changes.
             tmp = ComboBoxTipoMSSL.SelectedIndex
-            If cmbFunzionamento.SelectedIndex = 0 Then
+            If cmbFunzionamento.SelectedIndex = FUNZ_CFG_MODIS_RTU Then
                 'il dispotivo va configurato con modalita bridge'
                 cmbFunzInitBridge()
             Else

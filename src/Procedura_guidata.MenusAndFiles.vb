@@ -373,7 +373,7 @@ Partial Public Class Procedura_guidata
         ' The operating mode must be decoded before choosing between the bridge and remote
         ' initialisation.
         decodeCmb(cmbFunzionamento, INI_LEGGI(f, sezMain, KeyFunzionamento, ""))
-        If (cmbFunzionamento.SelectedIndex = 0) Then
+        If (cmbFunzionamento.SelectedIndex = FUNZ_CFG_MODIS_RTU) Then
             cmbFunzInitBridge()
         Else
             cmbFunzInitRemote()

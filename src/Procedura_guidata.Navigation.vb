@@ -131,7 +131,7 @@ Partial Public Class Procedura_guidata
             btnAvanti.Enabled = True
         ElseIf stato = 4 Then
             'verifico che l'utente voglia continuare
-            If (cmbFunzionamento.SelectedIndex = 1 And ComboBoxTipoMSSL.SelectedIndex = 0) Then
+            If (cmbFunzionamento.SelectedIndex = FUNZ_CFG_REMIO_RTU And ComboBoxTipoMSSL.SelectedIndex = 0) Then
                 ' The test above must match the one in btnIndietro_Click for stato 6. Otherwise
                 ' going back lands on a different page than the one that led forward.
                 stato = 5
@@ -454,7 +454,7 @@ Partial Public Class Procedura_guidata
             btnAvanti.Enabled = True
             btnIndietro.Enabled = True
         ElseIf stato = 6 Then 'indietro al P_4
-            If (cmbFunzionamento.SelectedIndex = 1 And ComboBoxTipoMSSL.SelectedIndex = 0) Then
+            If (cmbFunzionamento.SelectedIndex = FUNZ_CFG_REMIO_RTU And ComboBoxTipoMSSL.SelectedIndex = 0) Then
                 stato = 13
             Else
                 stato = 4

@@ -440,11 +440,11 @@ Partial Public Class Procedura_guidata
                 tmpID = ((mValues(0) And &HF0F))                                '60201-60203 & bit11-10-9-0
 
                 If (tmpID = &H201) Then
-                    analogica.tipo = 2
+                    analogica.tipo = DataTypeRegister.Signed16Bit
                 ElseIf (tmpID = &H301) Then
-                    analogica.tipo = 3
+                    analogica.tipo = DataTypeRegister.Signed32Bit
                 ElseIf (tmpID = &H200) Then
-                    analogica.tipo = 0
+                    analogica.tipo = DataTypeRegister.UnSigned16Bit
                 End If
 
                 analogiche(index - 1) = analogica
@@ -667,11 +667,11 @@ Partial Public Class Procedura_guidata
 
                 tmpID = ((mValues(0) And &HF0F))                                '60201-60203 & bit11-10-9-0
                 If (tmpID = &H201) Then
-                    analogica.tipo = 2
+                    analogica.tipo = DataTypeRegister.Signed16Bit
                 ElseIf (tmpID = &H301) Then
-                    analogica.tipo = 3
+                    analogica.tipo = DataTypeRegister.Signed32Bit
                 ElseIf (tmpID = &H200) Then
-                    analogica.tipo = 0
+                    analogica.tipo = DataTypeRegister.UnSigned16Bit
                 End If
 
                 analogiche(index - 1) = analogica

@@ -326,17 +326,17 @@ Partial Public Class Procedura_guidata
                 values(5) = a.scala(0) \ &H10000
                 values(6) = a.scala(0) Mod &H10000
 
-                setSignedLong(values, 5, a.scala(0), a.tipo = 2 Or a.tipo = 3)
-                setSignedLong(values, 7, a.scala(1), a.tipo = 2 Or a.tipo = 3)
-                setSignedLong(values, 9, a.scala(2), a.tipo = 2 Or a.tipo = 3)
-                setSignedLong(values, 11, a.scala(3), a.tipo = 2 Or a.tipo = 3)
+                setSignedLong(values, 5, a.scala(0), a.tipo = DataTypeRegister.Signed16Bit Or a.tipo = DataTypeRegister.Signed32Bit)
+                setSignedLong(values, 7, a.scala(1), a.tipo = DataTypeRegister.Signed16Bit Or a.tipo = DataTypeRegister.Signed32Bit)
+                setSignedLong(values, 9, a.scala(2), a.tipo = DataTypeRegister.Signed16Bit Or a.tipo = DataTypeRegister.Signed32Bit)
+                setSignedLong(values, 11, a.scala(3), a.tipo = DataTypeRegister.Signed16Bit Or a.tipo = DataTypeRegister.Signed32Bit)
 
                 setSignedLong(values, 13, a.fault, False)
 
                 ' For example, tipo 2 with faultMode 0 gives 0x200 | 0x40 | 0x1 = 0x241.
                 If a.faultMode = 0 Then values(0) = values(0) Or &H40
-                If a.tipo = 2 Or a.tipo = 3 Then values(0) = values(0) Or &H1
-                If a.tipo = 0 Or a.tipo = 2 Then
+                If a.tipo = DataTypeRegister.Signed16Bit Or a.tipo = DataTypeRegister.Signed32Bit Then values(0) = values(0) Or &H1
+                If a.tipo = DataTypeRegister.UnSigned16Bit Or a.tipo = DataTypeRegister.Signed16Bit Then
                     values(0) = values(0) Or &H200
                 Else
                     values(0) = values(0) Or &H300

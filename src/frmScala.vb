@@ -129,7 +129,7 @@ Public Class frmScala
         ' ranges are applied again explicitly before the values are written.
         cmbAnaSize.SelectedIndex = c.tipo
         updateAnaSize(False)
-        If c.tipo = 2 Or c.tipo = 3 Then
+        If c.tipo = DataTypeRegister.Signed16Bit Or c.tipo = DataTypeRegister.Signed32Bit Then
             'casi da convertire in negativo
             If c.scala(0) > 2147483647 Then
                 ' This stores a raw unsigned 32-bit value back into c.scala as a signed value, for
